@@ -23,6 +23,7 @@ Public Class frmMain
             ' Saved so that repeat and in-order modes know which song was last started.
             p = รายชื่อเพลง.lstPlaylist.SelectedIndex
             t.Enabled = True
+            btnPause.Text = "Pause"
             csCls.filename = รายชื่อเพลง.lstPlaylist.SelectedItem
             TextBox1.Text = csCls.filename
             csCls.playMusic()
@@ -98,6 +99,7 @@ Public Class frmMain
     Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         csCls.stopPlay()
         t.Enabled = False
+        btnPause.Text = "Pause"
     End Sub
 
 

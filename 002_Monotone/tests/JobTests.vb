@@ -138,6 +138,9 @@ Public Class JobTests
         Assert.True(Player.t.Enabled)
         Threading.Thread.Sleep(900)
         Assert.Equal(1, Library.positionInSec)
+        Player.btnPause.PerformClick()
+        Player.btnPlay.PerformClick()
+        Assert.Equal("Pause", Player.btnPause.Text)
     End Sub
 
     <Fact>
@@ -145,7 +148,9 @@ Public Class JobTests
         Song("a.wav", 2)
         Playlist.lstPlaylist.SelectedIndex = 0
         Player.btnPlay.PerformClick()
+        Player.btnPause.PerformClick()
         Player.btnStop.PerformClick()
+        Assert.Equal("Pause", Player.btnPause.Text)
         Assert.False(Player.t.Enabled)
         Assert.False(Library.isPlaying)
         Assert.False(Library.endOfSong)
