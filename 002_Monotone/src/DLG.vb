@@ -16,10 +16,13 @@ Public Class รายชื่อเพลง
 
         'Check to define dialog result 
         If mResult = DialogResult.Cancel Then
+            myOpenFileDialog.Dispose()
             Exit Sub
         End If
 
         lstPlaylist.Items.Add(myOpenFileDialog.FileName)
+        gbLst.Text = lstPlaylist.Items.Count & " เพลงใน list"
+        myOpenFileDialog.Dispose()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -52,7 +55,7 @@ Public Class รายชื่อเพลง
         mResult = myOpenFileDialog.ShowDialog()
 
         'Check to define dialog result 
-        If myOpenFileDialog.FileName.EndsWith(".m3u") Then
+        If myOpenFileDialog.FileName.EndsWith(".m3u", StringComparison.OrdinalIgnoreCase) Then
             lstPlaylist.Items.Clear()
             lstFiles = csCls.openPlaylist(myOpenFileDialog.FileName)
             For a = 0 To lstFiles.Count - 1
@@ -112,5 +115,7 @@ Public Class รายชื่อเพลง
                 lstPlaylist.Items.Add(MyFileL(nums))
             Next
         End If
+        gbLst.Text = lstPlaylist.Items.Count & " เพลงใน list"
+        fbdDlg.Dispose()
     End Sub
 End Class

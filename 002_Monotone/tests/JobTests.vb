@@ -42,6 +42,7 @@ Public Class JobTests
         Answer(Sub(d) Click(d, "Cancel"))
         Playlist.btnOpen.PerformClick()
         Assert.Equal(New Object() {file}, Playlist.lstPlaylist.Items.Cast(Of Object).ToArray())
+        Assert.Equal("1 เพลงใน list", Playlist.gbLst.Text)
     End Sub
 
     <Fact>
@@ -54,6 +55,7 @@ Public Class JobTests
         Answer(Sub(d) ChooseFolder(d, Folder))
         Playlist.btnAddDir.PerformClick()
         Assert.Equal({Path.Combine(Folder, "a.mp3"), Path.Combine(Folder, "b.mp3")}, Playlist.lstPlaylist.Items.Cast(Of String).OrderBy(Function(s) s).ToArray())
+        Assert.Equal("2 เพลงใน list", Playlist.gbLst.Text)
     End Sub
 
     <Fact>
@@ -96,7 +98,7 @@ Public Class JobTests
     <Fact>
     Sub Load_playlist_replaces_the_list_and_its_count()
         Song("old.wav", 1)
-        Dim m3u As String = Path.Combine(Folder, "list.m3u")
+        Dim m3u As String = Path.Combine(Folder, "LIST.M3U")
         File.WriteAllLines(m3u, {"#EXTM3U", "#EXTINF:1,one", "/music/one.mp3", "", "/music/two.wma"})
         Playlist.Show()
         Answer(Sub(d) ChooseFile(d, m3u, "Open"))
