@@ -20,7 +20,7 @@ Partial Class frmMain
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
-        Me.ppp = New System.Windows.Forms.TrackBar
+        Me.trkPosition = New System.Windows.Forms.TrackBar
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.lblPos = New System.Windows.Forms.Label
         Me.lblDur = New System.Windows.Forms.Label
@@ -36,23 +36,23 @@ Partial Class frmMain
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.TextBox1 = New System.Windows.Forms.TextBox
         Me.Label7 = New System.Windows.Forms.Label
-        Me.t = New System.Windows.Forms.Timer(Me.components)
-        Me.tPos = New System.Windows.Forms.TrackBar
-        CType(Me.ppp, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.tmrPlayback = New System.Windows.Forms.Timer(Me.components)
+        Me.trkVolume = New System.Windows.Forms.TrackBar
+        CType(Me.trkPosition, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox1.SuspendLayout()
         Me.StatusStrip1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
-        CType(Me.tPos, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.trkVolume, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'ppp
+        'trkPosition
         '
-        Me.ppp.BackColor = System.Drawing.Color.FromArgb(CType(CType(145, Byte), Integer), CType(CType(175, Byte), Integer), CType(CType(232, Byte), Integer))
-        Me.ppp.Location = New System.Drawing.Point(12, 93)
-        Me.ppp.Name = "ppp"
-        Me.ppp.Size = New System.Drawing.Size(237, 45)
-        Me.ppp.TabIndex = 1
-        Me.ppp.TickStyle = System.Windows.Forms.TickStyle.None
+        Me.trkPosition.BackColor = System.Drawing.Color.FromArgb(CType(CType(145, Byte), Integer), CType(CType(175, Byte), Integer), CType(CType(232, Byte), Integer))
+        Me.trkPosition.Location = New System.Drawing.Point(12, 93)
+        Me.trkPosition.Name = "trkPosition"
+        Me.trkPosition.Size = New System.Drawing.Size(237, 45)
+        Me.trkPosition.TabIndex = 1
+        Me.trkPosition.TickStyle = System.Windows.Forms.TickStyle.None
         '
         'GroupBox1
         '
@@ -189,16 +189,16 @@ Partial Class frmMain
         Me.Label7.TabIndex = 12
         Me.Label7.Text = "0                              100"
         '
-        'tPos
+        'trkVolume
         '
-        Me.tPos.BackColor = System.Drawing.Color.White
-        Me.tPos.Location = New System.Drawing.Point(255, 110)
-        Me.tPos.Maximum = 1000
-        Me.tPos.Name = "tPos"
-        Me.tPos.Size = New System.Drawing.Size(131, 45)
-        Me.tPos.TabIndex = 13
-        Me.tPos.TickFrequency = 0
-        Me.tPos.Value = 800
+        Me.trkVolume.BackColor = System.Drawing.Color.White
+        Me.trkVolume.Location = New System.Drawing.Point(255, 110)
+        Me.trkVolume.Maximum = 1000
+        Me.trkVolume.Name = "trkVolume"
+        Me.trkVolume.Size = New System.Drawing.Size(131, 45)
+        Me.trkVolume.TabIndex = 13
+        Me.trkVolume.TickFrequency = 0
+        Me.trkVolume.Value = 800
         '
         'frmMain
         '
@@ -215,25 +215,25 @@ Partial Class frmMain
         Me.Controls.Add(Me.btnPlay)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.ppp)
-        Me.Controls.Add(Me.tPos)
+        Me.Controls.Add(Me.trkPosition)
+        Me.Controls.Add(Me.trkVolume)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.Name = "frmMain"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "MonoTone 2.0"
-        CType(Me.ppp, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.trkPosition, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.StatusStrip1.ResumeLayout(False)
         Me.StatusStrip1.PerformLayout()
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
-        CType(Me.tPos, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.trkVolume, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents ppp As System.Windows.Forms.TrackBar
+    Friend WithEvents trkPosition As System.Windows.Forms.TrackBar
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
@@ -246,8 +246,8 @@ Partial Class frmMain
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents t As System.Windows.Forms.Timer
-    Friend WithEvents tPos As System.Windows.Forms.TrackBar
+    Friend WithEvents tmrPlayback As System.Windows.Forms.Timer
+    Friend WithEvents trkVolume As System.Windows.Forms.TrackBar
     Friend WithEvents lblPos As System.Windows.Forms.Label
     Friend WithEvents lblDur As System.Windows.Forms.Label
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox

@@ -2,7 +2,7 @@ Imports csMusicLibraryPro
 Public Class frmMain
 
     Dim csCls As New csMusicLibrary
-    Dim p As Integer = 0
+    Dim playingIndex As Integer = 0
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         รายชื่อเพลง.Show()
     End Sub
@@ -15,21 +15,21 @@ Public Class frmMain
         Process.Start("www.tuneplayer.example")
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlay.Click
+    Private Sub btnPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlay.Click
 
         If รายชื่อเพลง.lstPlaylist.SelectedIndex < 0 Then
             MessageBox.Show("เลือกเพลงก่อน กดปุ่ม Playlist เพื่อเลือก", " Error", MessageBoxButtons.OK)
         Else
             ' Saved so that repeat and in-order modes know which song was last started.
-            p = รายชื่อเพลง.lstPlaylist.SelectedIndex
-            t.Enabled = True
+            playingIndex = รายชื่อเพลง.lstPlaylist.SelectedIndex
+            tmrPlayback.Enabled = True
             btnPause.Text = "Pause"
             csCls.filename = รายชื่อเพลง.lstPlaylist.SelectedItem
             TextBox1.Text = csCls.filename
             csCls.playMusic()
             ' Maximum is set before Value so the new position stays inside the bar's range.
-            ppp.Maximum = csCls.durationInSec
-            ppp.Value = csCls.positionInSec
+            trkPosition.Maximum = csCls.durationInSec
+            trkPosition.Value = csCls.positionInSec
 
             lblDur.Text = "ความยาว: " & csCls.formatDuration
 
@@ -46,50 +46,50 @@ Public Class frmMain
         If str = "Pause" Then
             btnPause.Text = "Resume"
             csCls.pausePlay()
-            t.Enabled = False
+            tmrPlayback.Enabled = False
         Else
             btnPause.Text = "Pause"
             csCls.resumePlay()
-            t.Enabled = True
+            tmrPlayback.Enabled = True
         End If
 
     End Sub
     Private Sub TrackBar1_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        csCls.leftVolume = tPos.Value
-        csCls.rightVolume = tPos.Value
+        csCls.leftVolume = trkVolume.Value
+        csCls.rightVolume = trkVolume.Value
 
     End Sub
     ''' <summary>
     ''' Runs only while the timer is on. Once the song is no longer playing and has reached its end,
     ''' the next song is chosen by the mode buttons in the playlist window.
     ''' </summary>
-    Private Sub t_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles t.Tick
+    Private Sub tmrPlayback_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrPlayback.Tick
         If csCls.isPlaying Then
-            ppp.Value = csCls.positionInSec
+            trkPosition.Value = csCls.positionInSec
 
             lblPos.Text = "Position: " & csCls.formatPosition
         Else
             If รายชื่อเพลง.rbRepeat.Checked = True Then
                 If csCls.endOfSong = True Then
-                    รายชื่อเพลง.lstPlaylist.SelectedIndex = p
+                    รายชื่อเพลง.lstPlaylist.SelectedIndex = playingIndex
                     ' The Play handler reads the selection, so the selection must be set before
                     ' this call.
                     btnPlay.PerformClick()
                 End If
             ElseIf รายชื่อเพลง.rbRandom.Checked = True Then
                 If csCls.endOfSong = True Then
-                    Dim i As New Random
-                    รายชื่อเพลง.lstPlaylist.SelectedIndex = i.Next(0, รายชื่อเพลง.lstPlaylist.Items.Count)
+                    Dim randomizer As New Random
+                    รายชื่อเพลง.lstPlaylist.SelectedIndex = randomizer.Next(0, รายชื่อเพลง.lstPlaylist.Items.Count)
                     btnPlay.PerformClick()
-                    i = Nothing
+                    randomizer = Nothing
                 End If
             Else
                 If csCls.endOfSong = True Then
-                    p += 1
+                    playingIndex += 1
                     ' Wraps past the last song back to the first; with 5 songs, index 4 becomes 5
                     ' and then 0.
-                    If p >= รายชื่อเพลง.lstPlaylist.Items.Count Then p = 0
-                    รายชื่อเพลง.lstPlaylist.SelectedIndex = p
+                    If playingIndex >= รายชื่อเพลง.lstPlaylist.Items.Count Then playingIndex = 0
+                    รายชื่อเพลง.lstPlaylist.SelectedIndex = playingIndex
                     btnPlay.PerformClick()
                 End If
             End If
@@ -98,18 +98,18 @@ Public Class frmMain
 
     Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         csCls.stopPlay()
-        t.Enabled = False
+        tmrPlayback.Enabled = False
         btnPause.Text = "Pause"
     End Sub
 
 
-    Private Sub ppp_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ppp.Scroll
-        csCls.changePosition(ppp.Value)
+    Private Sub trkPosition_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trkPosition.Scroll
+        csCls.changePosition(trkPosition.Value)
     End Sub
 
-    Private Sub tPos_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tPos.Scroll
+    Private Sub trkVolume_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trkVolume.Scroll
         ' The volume bar runs from 0 to 1000, and both channels get the same value.
-        csCls.leftVolume = tPos.Value
-        csCls.rightVolume = tPos.Value
+        csCls.leftVolume = trkVolume.Value
+        csCls.rightVolume = trkVolume.Value
     End Sub
 End Class

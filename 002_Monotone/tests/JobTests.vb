@@ -115,13 +115,13 @@ Public Class JobTests
         Player.btnPlay.PerformClick()
         Assert.Equal(a, Player.TextBox1.Text)
         Assert.Equal("ความยาว: 00:02", Player.lblDur.Text)
-        Assert.Equal(2, Player.ppp.Maximum)
-        Assert.Equal(0, Player.ppp.Value)
+        Assert.Equal(2, Player.trkPosition.Maximum)
+        Assert.Equal(0, Player.trkPosition.Value)
         Assert.True(Library.isPlaying)
         Playlist.lstPlaylist.SelectedIndex = 1
         Raise(Playlist.lstPlaylist, "OnDoubleClick")
         Assert.Equal(b, Player.TextBox1.Text)
-        Assert.Equal(3, Player.ppp.Maximum)
+        Assert.Equal(3, Player.trkPosition.Maximum)
     End Sub
 
     <Fact>
@@ -132,12 +132,12 @@ Public Class JobTests
         Threading.Thread.Sleep(300)
         Player.btnPause.PerformClick()
         Assert.Equal("Resume", Player.btnPause.Text)
-        Assert.False(Player.t.Enabled)
+        Assert.False(Player.tmrPlayback.Enabled)
         Threading.Thread.Sleep(1200)
         Assert.Equal(0, Library.positionInSec)
         Player.btnPause.PerformClick()
         Assert.Equal("Pause", Player.btnPause.Text)
-        Assert.True(Player.t.Enabled)
+        Assert.True(Player.tmrPlayback.Enabled)
         Threading.Thread.Sleep(900)
         Assert.Equal(1, Library.positionInSec)
         Player.btnPause.PerformClick()
@@ -153,7 +153,7 @@ Public Class JobTests
         Player.btnPause.PerformClick()
         Player.btnStop.PerformClick()
         Assert.Equal("Pause", Player.btnPause.Text)
-        Assert.False(Player.t.Enabled)
+        Assert.False(Player.tmrPlayback.Enabled)
         Assert.False(Library.isPlaying)
         Assert.False(Library.endOfSong)
     End Sub
@@ -163,16 +163,16 @@ Public Class JobTests
         Song("a.wav", 5)
         Playlist.lstPlaylist.SelectedIndex = 0
         Player.btnPlay.PerformClick()
-        Player.ppp.Value = 3
-        Raise(Player.ppp, "OnScroll")
+        Player.trkPosition.Value = 3
+        Raise(Player.trkPosition, "OnScroll")
         Assert.Equal(3, Library.positionInSec)
         Assert.True(PumpUntil(Function() Player.lblPos.Text = "Position: 00:03", 1))
     End Sub
 
     <Fact>
     Sub Volume_bar_sets_both_channels()
-        Player.tPos.Value = 300
-        Raise(Player.tPos, "OnScroll")
+        Player.trkVolume.Value = 300
+        Raise(Player.trkVolume, "OnScroll")
         Assert.Equal(300, Library.leftVolume)
         Assert.Equal(300, Library.rightVolume)
     End Sub
@@ -182,7 +182,7 @@ Public Class JobTests
         Song("a.wav", 2) : Dim b As String = Song("b.wav", 1)
         Playlist.lstPlaylist.SelectedIndex = 0
         Player.btnPlay.PerformClick()
-        Assert.True(PumpUntil(Function() Player.ppp.Value = 1 AndAlso Player.lblPos.Text = "Position: 00:01", 2))
+        Assert.True(PumpUntil(Function() Player.trkPosition.Value = 1 AndAlso Player.lblPos.Text = "Position: 00:01", 2))
         Assert.True(PumpUntil(Function() Player.TextBox1.Text = b, 2))
         Assert.Equal(1, Playlist.lstPlaylist.SelectedIndex)
     End Sub

@@ -17,7 +17,7 @@ Public Class RuleTests
         AnswerOk()
         Player.btnPlay.PerformClick()
         Assert.Equal(" Error", caption)
-        Assert.False(Player.t.Enabled)
+        Assert.False(Player.tmrPlayback.Enabled)
         Assert.False(Library.isPlaying)
     End Sub
 
