@@ -3,13 +3,9 @@ Imports csMusicLibraryPro
 Public Class รายชื่อเพลง
 
     Dim csCls As New csMusicLibrary()
-    Dim p As Integer = 0
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
-        Dim lstFiles As New Collection
-
         Dim myOpenFileDialog As New OpenFileDialog
-        Dim countnow As Integer = 0
         Dim mResult As DialogResult = DialogResult.None
         myOpenFileDialog.Filter = "Supported Files (*.mp3, *.wav, *.wma)|*.mp3;*.wav;*.wma"
         mResult = myOpenFileDialog.ShowDialog()
@@ -26,22 +22,20 @@ Public Class รายชื่อเพลง
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim myFilelist As New SaveFileDialog
+        Dim mySaveFileDialog As New SaveFileDialog
         Dim MyCol As New Collection
         Dim mResult As DialogResult
-        Dim b As Integer = 0
         ' Items are copied in list order, and that is the order handed to savePlaylist.
         For a = 0 To lstPlaylist.Items.Count - 1
             MyCol.Add(lstPlaylist.Items.Item(a))
         Next
-        myFilelist.Filter = "M3U Playlist (*.m3u)|*.m3u"
-        mResult = myFilelist.ShowDialog()
+        mySaveFileDialog.Filter = "M3U Playlist (*.m3u)|*.m3u"
+        mResult = mySaveFileDialog.ShowDialog()
         If mResult = Windows.Forms.DialogResult.OK Then
-            csCls.savePlaylist(myFilelist.FileName, MyCol)
+            csCls.savePlaylist(mySaveFileDialog.FileName, MyCol)
         End If
-        b = 0
         mResult = DialogResult.None
-        myFilelist.Dispose()
+        mySaveFileDialog.Dispose()
         MyCol = Nothing
     End Sub
 
@@ -49,7 +43,6 @@ Public Class รายชื่อเพลง
         Dim lstFiles As New Collection
 
         Dim myOpenFileDialog As New OpenFileDialog
-        Dim countnow As Integer = 0
         Dim mResult As DialogResult = DialogResult.None
         myOpenFileDialog.Filter = "M3U Playlist (*.m3u)|*.m3u"
         mResult = myOpenFileDialog.ShowDialog()
@@ -67,7 +60,6 @@ Public Class รายชื่อเพลง
         gbLst.Text = lstPlaylist.Items.Count & " เพลงใน list"
         myOpenFileDialog.Dispose()
         lstFiles = Nothing
-        countnow = 0
         Me.DialogResult = DialogResult.None
     End Sub
 
@@ -83,13 +75,13 @@ Public Class รายชื่อเพลง
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
-        Dim asdf As Integer
-        asdf = MessageBox.Show("ต้องการลบเพลงใน list ทั้งหมด?", "ลบเพลงทั้งหมด?", MessageBoxButtons.YesNo)
-        If asdf = DialogResult.Yes Then
+        Dim answer As Integer
+        answer = MessageBox.Show("ต้องการลบเพลงใน list ทั้งหมด?", "ลบเพลงทั้งหมด?", MessageBoxButtons.YesNo)
+        If answer = DialogResult.Yes Then
             lstPlaylist.Items.Clear()
             gbLst.Text = lstPlaylist.Items.Count & " เพลงใน list"
         End If
-        asdf = DialogResult.None
+        answer = DialogResult.None
     End Sub
 
     Private Sub lstPlaylist_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPlaylist.DoubleClick
@@ -103,16 +95,16 @@ Public Class รายชื่อเพลง
         Dim fbdDlgRes As DialogResult = DialogResult.None
         fbdDlgRes = fbdDlg.ShowDialog
         Dim PathSel As String = fbdDlg.SelectedPath
-        Dim MyFileL As String()
-        Dim nums As Integer
+        Dim mp3Files As String()
+        Dim i As Integer
         ' Files are added only when the selected path names an existing folder.
         Dim dirExists As Boolean = IO.Directory.Exists(PathSel)
         If dirExists = True Then
             ' Only MP3 files directly inside the folder are taken; subfolders are not searched.
-            MyFileL = IO.Directory.GetFiles(PathSel, "*.mp3")
+            mp3Files = IO.Directory.GetFiles(PathSel, "*.mp3")
             ' For a folder with no MP3 files UBound is -1, so the loop does not run.
-            For nums = LBound(MyFileL) To UBound(MyFileL)
-                lstPlaylist.Items.Add(MyFileL(nums))
+            For i = LBound(mp3Files) To UBound(mp3Files)
+                lstPlaylist.Items.Add(mp3Files(i))
             Next
         End If
         gbLst.Text = lstPlaylist.Items.Count & " เพลงใน list"
